@@ -41,8 +41,7 @@ Namespace EmployeesDataSetTableAdapters
         Private Shared Function Command(sql As String, ParamArray columns As String()) As NpgsqlCommand
             Dim result As New NpgsqlCommand(sql)
             For Each column In columns
-                result.Parameters.Add(New NpgsqlParameter With {.ParameterName = column, .SourceColumn = column,
-                    .SourceVersion = If(column = "EmployeeID", DataRowVersion.Original, DataRowVersion.Current)})
+                result.Parameters.Add(New NpgsqlParameter With {.ParameterName = column, .SourceColumn = column})
             Next
             Return result
         End Function
