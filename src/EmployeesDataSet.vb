@@ -87,12 +87,21 @@ Namespace EmployeesDataSetTableAdapters
             Dim count = 0
             Using connection = EmployeesTableAdapter.Connect()
                 connection.Open()
-                Using transaction = connection.BeginTransaction()
-                    For Each rows In changes
-                        count += EmployeesTableAdapter.Update(rows, transaction)
+                Try
+                    Using transaction = connection.BeginTransaction()
+                        For Each rows In changes
+                            count += EmployeesTableAdapter.Update(rows, transaction)
+                        Next
+                        transaction.Commit()
+                    End Using
+                Catch
+                    ' Rolled back: the rows that were inserted are to be inserted again.
+                    For Each row In changes(0)
+                        row.AcceptChanges()
+                        row.SetAdded()
                     Next
-                    transaction.Commit()
-                End Using
+                    Throw
+                End Try
             End Using
             dataSet.AcceptChanges()
             Return count

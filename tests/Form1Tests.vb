@@ -153,13 +153,17 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Save_writes_nothing_when_one_write_fails()
+    Public Sub Save_writes_nothing_when_one_write_fails_and_all_once_mended()
         Seed("Ana Garcia", "Luis Perez")
         Open()
         Form.BindingNavigatorAddNewItem.PerformClick()
         Type(2, "FirstNameTextBox", "Eva")
+        Type(2, "LastNameTextBox", "Sanz")
         Type(1, "LastNameTextBox", New String("x"c, 51))
         Assert.ThrowsAny(Of PostgresException)(Sub() Form.EmployeesBindingNavigatorSaveItem.PerformClick())
         Assert.Equal({"1 Ana Garcia", "2 Luis Perez"}, Rows())
+        Type(1, "LastNameTextBox", "Gil")
+        Form.EmployeesBindingNavigatorSaveItem.PerformClick()
+        Assert.Equal({"1 Ana Garcia", "2 Luis Gil", "4 Eva Sanz"}, Rows())
     End Sub
 End Class
